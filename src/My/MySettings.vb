@@ -120,4 +120,17 @@ Namespace My
             End Set
         End Property
     End Class
+
+    ''' <summary>
+    ''' My.Settings: the one shared MySettings.
+    ''' </summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module MySettingsProperty
+
+        Friend ReadOnly Property Settings() As Global.WelteRix.My.MySettings
+            Get
+                Return Global.WelteRix.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
