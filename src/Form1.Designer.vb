@@ -428,6 +428,8 @@ Partial Class Form1
         Me.TbxRF_Timer.Location = New System.Drawing.Point(253, 1)
         Me.TbxRF_Timer.Name = "TbxRF_Timer"
         Me.TbxRF_Timer.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.TbxRF_Timer.Properties.MaxValue = New Decimal(New Integer() {2147483, 0, 0, 0})
+        Me.TbxRF_Timer.Properties.MinValue = New Decimal(New Integer() {1, 0, 0, 0})
         Me.TbxRF_Timer.Size = New System.Drawing.Size(52, 20)
         Me.TbxRF_Timer.TabIndex = 1
         '
@@ -438,6 +440,8 @@ Partial Class Form1
         Me.TbxPG_Loop.Location = New System.Drawing.Point(253, 22)
         Me.TbxPG_Loop.Name = "TbxPG_Loop"
         Me.TbxPG_Loop.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.TbxPG_Loop.Properties.MaxValue = New Decimal(New Integer() {2147483647, 0, 0, 0})
+        Me.TbxPG_Loop.Properties.MinValue = New Decimal(New Integer() {1, 0, 0, 0})
         Me.TbxPG_Loop.Size = New System.Drawing.Size(52, 20)
         Me.TbxPG_Loop.TabIndex = 1
         '

@@ -119,6 +119,15 @@ Public Class BoardTests
             ' Pages of rows area / 66 rows, plus two, twice over in each refresh period.
             Dim pages = 2 / (board.BandedGridView1.GetViewInfo().RowsLoadInfo.MaxRowsHeight / 66)
             Assert.InRange(board.Timer_Scroll_Page.Interval, 30000 / ((pages + 2) * 2) - 1, 30000 / ((pages + 2) * 2) + 1)
+
+            ' Neither setting spins below one, which would leave no timer interval here and at every start.
+            board.TbxRF_Timer.EditValue = 1
+            board.TbxPG_Loop.EditValue = 1
+            board.TbxRF_Timer.DownButton()
+            board.TbxPG_Loop.DownButton()
+            Click(board.BtnApplySetting)
+            Assert.Equal({1, 1}, {Settings.RF_TIMER, Settings.PG_LOOP})
+            Assert.Equal(1000, board.Timer_Refresh_Data.Interval)
         End Using
     End Sub
 

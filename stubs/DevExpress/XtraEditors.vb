@@ -77,6 +77,20 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
 
         Public ReadOnly Property Buttons As New List(Of EditorButton)
+
+        ' The range that the user can spin or type the value in. A minimum above the maximum raises the
+        ' maximum to it, so the maximum is set first.
+        Public WriteOnly Property MaxValue As Decimal
+            Set(value As Decimal)
+                CType(OwnerEdit, NumericUpDown).Maximum = value
+            End Set
+        End Property
+
+        Public WriteOnly Property MinValue As Decimal
+            Set(value As Decimal)
+                CType(OwnerEdit, NumericUpDown).Minimum = value
+            End Set
+        End Property
     End Class
 
 End Namespace
@@ -149,6 +163,7 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             Me.Minimum = Decimal.MinValue
             Me.Maximum = Decimal.MaxValue
+            Properties.OwnerEdit = Me
         End Sub
 
         Public ReadOnly Property Properties As New RepositoryItemSpinEdit
