@@ -69,7 +69,7 @@ Public Class Form1
         ' Rows per page is the visible row area divided by 66. Example: 660 / 66 = 10, so 50 rows
         ' make 5 pages.
         Dim RowCanDisp As Double = GridInfo.RowsLoadInfo.MaxRowsHeight / 66
-        Dim TotalRows As Single = CSng((Me.BandedGridView1.RowCount / RowCanDisp))
+        Dim TotalRows As Single = Me.BandedGridView1.RowCount / RowCanDisp
 
         ' Both timers are stopped and restarted together so refresh and paging begin a fresh
         ' cycle.
@@ -78,7 +78,7 @@ Public Class Form1
         Me.Timer_Refresh_Data.Interval = My.Settings.RF_TIMER * 1000
         ' Paging is timed so the page cycle repeats PG_LOOP times per refresh. Example: 60 s gives
         ' 60000 ms; with 5 pages and PG_LOOP 1, 60000 / 7 ≈ 8571 ms per page.
-        Me.Timer_Scroll_Page.Interval = CSng((Me.Timer_Refresh_Data.Interval) / ((TotalRows + 2) * My.Settings.PG_LOOP))
+        Me.Timer_Scroll_Page.Interval = CSng(Me.Timer_Refresh_Data.Interval / ((TotalRows + 2) * My.Settings.PG_LOOP))
         Me.Timer_Refresh_Data.Enabled = True
         Me.Timer_Refresh_Data.Start()
         Me.Timer_Scroll_Page.Enabled = True
