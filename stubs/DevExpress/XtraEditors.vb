@@ -78,8 +78,7 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public ReadOnly Property Buttons As New List(Of EditorButton)
 
-        ' The range that the user can spin or type the value in. A minimum above the maximum raises the
-        ' maximum to it, so the maximum is set first.
+        ' The range that the user can spin or type the value in.
         Public WriteOnly Property MaxValue As Decimal
             Set(value As Decimal)
                 CType(OwnerEdit, NumericUpDown).Maximum = value
